@@ -1,0 +1,5 @@
+Namespace Cylaza.Mediware.CAS.Domain
+    ''' <summary>Search criteria for a Retrieve call; the page passes it empty, for all records.</summary>
+    Public Class Criteria
+    End Class
+End Namespace
