@@ -3,6 +3,7 @@ Option Explicit On
 Namespace ASP
 Public Class tv_tvoptokencallmapping_aspx
     Inherits Global.TV_TVOPTokenCallMapping
+    Implements System.Web.SessionState.IRequiresSessionState
 
     Private Shared __initialized As Boolean
 
