@@ -47,6 +47,8 @@ error_log $ROOT/logs/nginx-error.log;
 events {}
 http {
   access_log off;
+  charset utf-8;
+  charset_types text/html text/css application/javascript;
   client_body_temp_path $ROOT/logs;
   fastcgi_temp_path $ROOT/logs;
   server {
