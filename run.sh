@@ -27,7 +27,7 @@ trap 'exit 130' INT TERM
 
 if ! pg_lsclusters -h | grep -q online; then pg_ctlcluster 15 main start; PG_STARTED=1; fi
 psql_postgres() { su postgres -c "psql -qAt -v ON_ERROR_STOP=1 $*"; }
-if [ "${1:-}" = test ]; then psql_postgres "-c 'DROP DATABASE IF EXISTS optoken'"; fi
+if [ "${1:-}" = test ]; then psql_postgres "-c 'DROP DATABASE IF EXISTS optoken WITH (FORCE)'"; fi
 if [ -z "$(psql_postgres "-c \"SELECT 1 FROM pg_roles WHERE rolname = 'optoken'\"")" ]; then
   psql_postgres "-c \"CREATE ROLE optoken LOGIN PASSWORD 'optoken'\""
 fi
@@ -48,7 +48,7 @@ events {}
 http {
   access_log off;
   charset utf-8;
-  charset_types text/html text/css application/javascript;
+  charset_types text/css application/javascript;
   client_body_temp_path $ROOT/logs;
   fastcgi_temp_path $ROOT/logs;
   server {
