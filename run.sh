@@ -8,8 +8,10 @@ cd "$(dirname "$0")"
 ROOT=$PWD PORT=${PORT:-8080} FASTCGI_PORT=${FASTCGI_PORT:-9000}
 export MONO_IOMAP=all
 
-if ! command -v fastcgi-mono-server4 nginx x86_64-w64-mingw32-windres cpp pg_ctlcluster >/dev/null \
-    || [ ! -e /usr/lib/mono/4.5/mcs.exe ]; then
+for tool in mono fastcgi-mono-server4 nginx x86_64-w64-mingw32-windres cpp pg_ctlcluster; do
+  command -v "$tool" >/dev/null || MISSING=1
+done
+if [ -n "${MISSING:-}" ]; then
   apt-get update -qq
   DEBIAN_FRONTEND=noninteractive apt-get install -y -qq mono-devel mono-fastcgi-server4 nginx-light postgresql \
     binutils-mingw-w64-x86-64 cpp >/dev/null
