@@ -6,7 +6,6 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 ROOT=$PWD PORT=${PORT:-8080} FASTCGI_PORT=${FASTCGI_PORT:-9000}
-export MONO_IOMAP=all
 
 for tool in mono fastcgi-mono-server4 nginx x86_64-w64-mingw32-windres cpp pg_ctlcluster; do
   command -v "$tool" >/dev/null || MISSING=1
