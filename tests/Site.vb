@@ -52,23 +52,24 @@ Public Class Site
 
     ''' <summary>Posts the form back with these name, value pairs added, e.g. "btnAdd.x", "1", "btnAdd.y", "1".</summary>
     Public Function Post(ByVal ParamArray NamesAndValues() As String) As String
-        Dim _Fields As Dictionary(Of String, String) = Fields()
-        For i As Integer = 0 To NamesAndValues.Length - 1 Step 2
-            _Fields(NamesAndValues(i)) = NamesAndValues(i + 1)
-        Next
+        Dim _Fields As Dictionary(Of String, String) = WithPairs(Fields(), NamesAndValues)
         Html = Send(PagePath, String.Join("&", _Fields.Select(Function(f) Uri.EscapeDataString(f.Key) & "=" & Uri.EscapeDataString(f.Value))), "application/x-www-form-urlencoded")
         Return Html
     End Function
 
     ''' <summary>Calls the page method LoadAjax as the page's script does and returns its answer "d".</summary>
     Public Function LoadAjax(ByVal ParamArray NamesAndValues() As String) As String
-        Dim _ParamData As New Dictionary(Of String, String)
-        For i As Integer = 0 To NamesAndValues.Length - 1 Step 2
-            _ParamData(NamesAndValues(i)) = NamesAndValues(i + 1)
-        Next
+        Dim _ParamData As Dictionary(Of String, String) = WithPairs(New Dictionary(Of String, String), NamesAndValues)
         Dim _Json As New System.Web.Script.Serialization.JavaScriptSerializer
         Dim _Body As String = _Json.Serialize(New Dictionary(Of String, Object) From {{"paramData", _ParamData}})
         Return _Json.Deserialize(Of Dictionary(Of String, Object))(Send(PagePath & "/LoadAjax", _Body, "application/json; charset=utf-8"))("d")
+    End Function
+
+    Private Shared Function WithPairs(ByVal Target As Dictionary(Of String, String), ByVal NamesAndValues() As String) As Dictionary(Of String, String)
+        For i As Integer = 0 To NamesAndValues.Length - 1 Step 2
+            Target(NamesAndValues(i)) = NamesAndValues(i + 1)
+        Next
+        Return Target
     End Function
 
     Private Shared Function Attribute(ByVal Tag As String, ByVal Name As String) As String
