@@ -327,7 +327,7 @@ Partial Class TV_TVOPTokenCallMapping
             CMBOPcounters.DataSource = Nothing
         End If
 
-        CMBOPcounters.Items.Insert(0, "--Select--")
         CMBOPcounters.DataBind()
+        CMBOPcounters.Items.Insert(0, "--Select--")
     End Sub
 End Class

@@ -43,7 +43,7 @@ Public Class PageTests
         Assert.Contains("<option value=""ADDA"">ADDA Clinic</option>", _Html)
         Assert.Contains("<option selected=""selected"" value=""ADDB"">ADDB Clinic</option>", _Html)
         Assert.DoesNotContain("aspNetDisabled", _Html)
-        Assert.Equal("ADDB1", _Site.Fields()("CMBOPcounters"))
+        Assert.Equal("--Select--", _Site.Fields()("CMBOPcounters"))
         Assert.Contains("ADDB Counter 2", _Html)
         Assert.DoesNotContain("ADDA Counter", _Html)
         Assert.Equal("AL", _Site.Fields()("cmbType"))
