@@ -63,7 +63,6 @@ Partial Class TV_TVOPTokenCallMapping
         ' next line throws.
         _Hos = _HosBLL.Retrieve(_HosCri).ElementAtOrDefault(0)
         If _Hos.CentralHospital = False Then
-            Dim HoCode = Session("HoCode")
             ' For a non-central hospital the clinic list is shown but locked.
             ddlClinic.Enabled = False
             Dim _ItemDT As DataTable
@@ -251,7 +250,6 @@ Partial Class TV_TVOPTokenCallMapping
             Select Case paramData("Type")
                 Case "Room"
                     Dim TVDisplaySystemBLL As New TVDisplaySystemBLL
-                    Dim _RoomID As String = paramData("SelId").Trim
                     ' The filter is uppercased and has its single quotes doubled before it is
                     ' sent; HighlightMatch still gets the raw filter.
                     _Dt = TVDisplaySystemBLL.GetTVConsultingRoomsforSearch(paramData("ClinicId"), paramData("sFilter").ToUpper.Replace("'", "''"), paramData("SelId").Trim, "OP")
